@@ -39,4 +39,12 @@ Namespace My
             End Get
         End Property
     End Class
+
+    Friend Module MySettingsProperty
+        Friend ReadOnly Property Settings() As Global.My.MySettings
+            Get
+                Return Global.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
